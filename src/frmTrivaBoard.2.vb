@@ -106,6 +106,10 @@ Partial Public Class frmTrivaBoard
         ExitApplication()
     End Sub
 
+    Private Sub ExitApplication()
+        Application.Exit()
+    End Sub
+
     Private Sub HandleNewGameClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' NewGame does not reset the score, so it is cleared here first.
         score = 0

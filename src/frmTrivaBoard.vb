@@ -7,6 +7,14 @@ Partial Public Class frmTrivaBoard
     Public FormQuestion As QuestionForm
     Public QuestNum As Integer
 
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+    End Sub
+
     Private Sub OnNewGameClick(ByVal sender As Object, ByVal e As System.EventArgs)
         NewGame()
     End Sub
