@@ -9,7 +9,7 @@ Partial Public Class frmTrivaBoard
     ''' The number is set before ShowDialog, and the answer is read only after the dialog
     ''' closes. The button is disabled before check so this question counts as used.
     ''' </summary>
-    Private Sub HandleFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HandleFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQ20.Click
         QuestNum = 20
         FormQuestion.QuestionNumber = QuestNum
         FormQuestion.ShowDialog()
@@ -102,7 +102,7 @@ Partial Public Class frmTrivaBoard
         Me.lblScore.Text = FormatCurrency(score)
     End Sub
 
-    Private Sub HandleExitClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HandleExitClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         ExitApplication()
     End Sub
 
@@ -110,7 +110,7 @@ Partial Public Class frmTrivaBoard
         Application.Exit()
     End Sub
 
-    Private Sub HandleNewGameClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HandleNewGameClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewGame.Click
         ' NewGame does not reset the score, so it is cleared here first.
         score = 0
         PlayerName = ""

@@ -13,9 +13,10 @@ Partial Public Class frmTrivaBoard
         'This call is required by the Windows Form Designer.
         InitializeComponent()
 
+        FormQuestion = New QuestionForm()
     End Sub
 
-    Private Sub OnNewGameClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnNewGameClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         NewGame()
     End Sub
 
@@ -23,7 +24,7 @@ Partial Public Class frmTrivaBoard
     ''' All nineteen handlers repeat the same steps in the same order and differ only in the number
     ''' and the button. A change to one must be made to all of them.
     ''' </summary>
-    Private Sub OnQuestion1Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnQuestion1Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnQ1.Click
         ' QuestNum keeps this value after the handler returns and holds the last question opened.
         QuestNum = 1
         ' This must be assigned before ShowDialog, because the dialog has already run and closed
@@ -42,7 +43,7 @@ Partial Public Class frmTrivaBoard
         check()
     End Sub
 
-    Private Sub OnQuestion2Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnQuestion2Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnQ2.Click
         QuestNum = 2
         FormQuestion.QuestionNumber = QuestNum
         FormQuestion.ShowDialog()
@@ -52,7 +53,7 @@ Partial Public Class frmTrivaBoard
         check()
     End Sub
 
-    Private Sub OnQuestion3Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnQuestion3Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnQ3.Click
         QuestNum = 3
         FormQuestion.QuestionNumber = QuestNum
         FormQuestion.ShowDialog()
@@ -62,7 +63,7 @@ Partial Public Class frmTrivaBoard
         check()
     End Sub
 
-    Private Sub OnQuestion4Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnQuestion4Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnQ4.Click
         QuestNum = 4
         FormQuestion.QuestionNumber = QuestNum
         FormQuestion.ShowDialog()
@@ -72,7 +73,7 @@ Partial Public Class frmTrivaBoard
         check()
     End Sub
 
-    Private Sub OnQuestion5Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnQuestion5Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnQ5.Click
         QuestNum = 5
         FormQuestion.QuestionNumber = QuestNum
         FormQuestion.ShowDialog()
@@ -82,7 +83,7 @@ Partial Public Class frmTrivaBoard
         check()
     End Sub
 
-    Private Sub OnQuestion6Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnQuestion6Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnQ6.Click
         QuestNum = 6
         FormQuestion.QuestionNumber = QuestNum
         FormQuestion.ShowDialog()
@@ -92,7 +93,7 @@ Partial Public Class frmTrivaBoard
         check()
     End Sub
 
-    Private Sub OnQuestion7Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnQuestion7Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnQ7.Click
         QuestNum = 7
         FormQuestion.QuestionNumber = QuestNum
         FormQuestion.ShowDialog()
@@ -102,7 +103,7 @@ Partial Public Class frmTrivaBoard
         check()
     End Sub
 
-    Private Sub OnQuestion8Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnQuestion8Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnQ8.Click
         QuestNum = 8
         FormQuestion.QuestionNumber = QuestNum
         FormQuestion.ShowDialog()
@@ -112,7 +113,7 @@ Partial Public Class frmTrivaBoard
         check()
     End Sub
 
-    Private Sub OnQuestion9Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnQuestion9Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnQ9.Click
         QuestNum = 9
         FormQuestion.QuestionNumber = QuestNum
         FormQuestion.ShowDialog()
@@ -122,7 +123,7 @@ Partial Public Class frmTrivaBoard
         check()
     End Sub
 
-    Private Sub OnQuestion10Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnQuestion10Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnQ10.Click
         QuestNum = 10
         FormQuestion.QuestionNumber = QuestNum
         FormQuestion.ShowDialog()
@@ -132,7 +133,7 @@ Partial Public Class frmTrivaBoard
         check()
     End Sub
 
-    Private Sub OnQuestion11Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnQuestion11Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnQ11.Click
         QuestNum = 11
         FormQuestion.QuestionNumber = QuestNum
         FormQuestion.ShowDialog()
@@ -142,7 +143,7 @@ Partial Public Class frmTrivaBoard
         check()
     End Sub
 
-    Private Sub OnQuestion12Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnQuestion12Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnQ12.Click
         QuestNum = 12
         FormQuestion.QuestionNumber = QuestNum
         FormQuestion.ShowDialog()
@@ -152,7 +153,7 @@ Partial Public Class frmTrivaBoard
         check()
     End Sub
 
-    Private Sub OnQuestion13Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnQuestion13Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnQ13.Click
         QuestNum = 13
         FormQuestion.QuestionNumber = QuestNum
         FormQuestion.ShowDialog()
@@ -162,7 +163,7 @@ Partial Public Class frmTrivaBoard
         check()
     End Sub
 
-    Private Sub OnQuestion14Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnQuestion14Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnQ14.Click
         QuestNum = 14
         FormQuestion.QuestionNumber = QuestNum
         FormQuestion.ShowDialog()
@@ -172,7 +173,7 @@ Partial Public Class frmTrivaBoard
         check()
     End Sub
 
-    Private Sub OnQuestion15Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnQuestion15Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnQ15.Click
         QuestNum = 15
         FormQuestion.QuestionNumber = QuestNum
         FormQuestion.ShowDialog()
@@ -182,7 +183,7 @@ Partial Public Class frmTrivaBoard
         check()
     End Sub
 
-    Private Sub OnQuestion16Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnQuestion16Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnQ16.Click
         QuestNum = 16
         FormQuestion.QuestionNumber = QuestNum
         FormQuestion.ShowDialog()
@@ -192,7 +193,7 @@ Partial Public Class frmTrivaBoard
         check()
     End Sub
 
-    Private Sub OnQuestion17Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnQuestion17Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnQ17.Click
         QuestNum = 17
         FormQuestion.QuestionNumber = QuestNum
         FormQuestion.ShowDialog()
@@ -202,7 +203,7 @@ Partial Public Class frmTrivaBoard
         check()
     End Sub
 
-    Private Sub OnQuestion18Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnQuestion18Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnQ18.Click
         QuestNum = 18
         FormQuestion.QuestionNumber = QuestNum
         FormQuestion.ShowDialog()
@@ -212,7 +213,7 @@ Partial Public Class frmTrivaBoard
         check()
     End Sub
 
-    Private Sub OnQuestion19Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnQuestion19Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnQ19.Click
         QuestNum = 19
         FormQuestion.QuestionNumber = QuestNum
         FormQuestion.ShowDialog()
