@@ -694,8 +694,9 @@ DrawAgain:
                 fullHouse = 1
             End If
             payout = 0
-            ' hasAce only records that some ace is present, because 1 can only come from an ace.
-            If hasAce = 1 And straight = 1 And flush = 1 Then
+            ' hasAce only records that some ace is present, which the wheel A-2-3-4-5 has too. Only
+            ' A-K-Q-J-10 sorts lowRanks to 1 to 5, so the royal also needs lowRanks(4) = 5.
+            If hasAce = 1 And lowRanks(4) = 5 And straight = 1 And flush = 1 Then
                 royalFlush = 1
             End If
             If straight = 1 And flush = 1 Then

@@ -158,6 +158,7 @@ Public Class PokerTests
     <Theory>
     <InlineData("IsCardLocked", "Royal Flush!!!")>
     <InlineData("IsCardSelected", "Strait Flush!!!")>
+    <InlineData("8 9 10 11 20", "Strait Flush!!!")>
     <InlineData("IsSwapAllowed", "4 of a kind!")>
     <InlineData("IsCashOut", "Full house!")>
     <InlineData("UsePresetHandB", "Flush!")>
