@@ -19,24 +19,9 @@ Public Class frmPokerSlot
         DrawHandImages(picCard1, picCard2, picCard3, picCard4, picCard5, imlCards)
     End Sub
 
-    Private Sub OnCard1Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picCard1.Click
-        ShowHoldStatus(lblHold1)
-    End Sub
-
-    Private Sub OnCard2Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picCard2.Click
-        ShowHoldStatus(lblHold2)
-    End Sub
-
-    Private Sub OnCard3Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picCard3.Click
-        ShowHoldStatus(lblHold3)
-    End Sub
-
-    Private Sub OnCard4Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picCard4.Click
-        ShowHoldStatus(lblHold4)
-    End Sub
-
-    Private Sub OnCard5Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picCard5.Click
-        ShowHoldStatus(lblHold5)
+    Private Sub OnCardClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles picCard1.Click, picCard2.Click, picCard3.Click, picCard4.Click, picCard5.Click
+        ' Each card's hold label stands under it and has its number.
+        ShowHoldStatus(Controls(CStr(sender.Name).Replace("picCard", "lblHold")))
     End Sub
 
     Private Sub OnDealClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDeal.Click
