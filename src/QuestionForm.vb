@@ -34,6 +34,8 @@ Partial Public Class QuestionForm
         'Loads QA.txt to display questions and answers.
         strmReader = File.OpenText("QA.txt")
 
+        ' A form closed unanswered keeps this, so it counts as a wrong answer.
+        correct = False
         rowNum = 0
 
         While rowNum <= 19

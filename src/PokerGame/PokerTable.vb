@@ -84,8 +84,8 @@ Module PokerTable
         Dim cashText As String
         Dim coin As Integer
 
-        ' The deal label holds the round state. "Deal" starts a new hand, and any other text runs
-        ' the draw. It is blanked while cards animate and becomes "Draw" once the hand is shown.
+        ' The deal label holds the round state. "Deal" starts a new hand and "Draw" runs the draw.
+        ' It is blanked while cards animate, so a click then does nothing.
         If CType(dealLabel, Label).Text = "Deal" Then
             ' With no bet the round does not start, and IsRoundOver and the labels are left
             ' unchanged.
@@ -254,7 +254,7 @@ DealAgain:
             ' Hold toggling is allowed only between the deal and the draw. It is cleared again
             ' when the round ends.
             IsHeld = True
-        Else
+        ElseIf CType(dealLabel, Label).Text = "Draw" Then
             CType(dealLabel, Label).Text = ""
             ' Holds are read from the label text. Only the exact text "HOLD" counts, so "DRAW" and
             ' "" both mean the card is replaced.

@@ -110,12 +110,21 @@ Public Class PokerTests
     <Fact>
     Public Sub DealShowsFiveDistinctCards()
         Play(1, 1, Sub(machine)
+                       ' A second click on the blank deal label while the cards are dealt is ignored.
+                       Dim again As EventHandler = Nothing
+                       again = Sub()
+                                   RemoveHandler machine.picCard1.BackgroundImageChanged, again
+                                   Click(machine.lblDeal)
+                               End Sub
+                       AddHandler machine.picCard1.BackgroundImageChanged, again
                        Click(machine.lblDeal)
                        Dim dealt As Integer() = Cards(machine)
                        Assert.Equal(5, dealt.Distinct().Count())
                        Assert.All(dealt, Sub(card) Assert.InRange(card, 8, 59))
                        Assert.Equal("Draw", machine.lblDeal.Text)
                        Assert.True(IsHeld)
+                       Assert.False(IsRoundOver)
+                       Assert.Equal(1, Credits.Bet)
                    End Sub)
     End Sub
 
