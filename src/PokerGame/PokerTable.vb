@@ -252,10 +252,11 @@ DealAgain:
             My.Computer.Audio.Stop()
             CType(dealLabel, Label).Text = "Draw"
             ' Hold toggling is allowed only between the deal and the draw. It is cleared again
-            ' when the round ends.
+            ' when the draw starts.
             IsHeld = True
         ElseIf CType(dealLabel, Label).Text = "Draw" Then
             CType(dealLabel, Label).Text = ""
+            IsHeld = False
             ' Holds are read from the label text. Only the exact text "HOLD" counts, so "DRAW" and
             ' "" both mean the card is replaced.
             If CType(hold1, Label).Text = "HOLD" Then

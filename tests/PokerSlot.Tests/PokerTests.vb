@@ -54,6 +54,18 @@ Public Class PokerTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' Does the action once, the next time the card's image changes: in the middle of a deal or draw.
+    ''' </summary>
+    Private Shared Sub OnNextImage(ByVal card As Control, ByVal action As Action)
+        Dim handler As EventHandler = Nothing
+        handler = Sub()
+                      RemoveHandler card.BackgroundImageChanged, handler
+                      action()
+                  End Sub
+        AddHandler card.BackgroundImageChanged, handler
+    End Sub
+
     <Fact>
     Public Sub InsertedCoinsShowAsCreditsAndAsCash()
         Play(3, 0, Sub(machine)
@@ -111,12 +123,7 @@ Public Class PokerTests
     Public Sub DealShowsFiveDistinctCards()
         Play(1, 1, Sub(machine)
                        ' A second click on the blank deal label while the cards are dealt is ignored.
-                       Dim again As EventHandler = Nothing
-                       again = Sub()
-                                   RemoveHandler machine.picCard1.BackgroundImageChanged, again
-                                   Click(machine.lblDeal)
-                               End Sub
-                       AddHandler machine.picCard1.BackgroundImageChanged, again
+                       OnNextImage(machine.picCard1, Sub() Click(machine.lblDeal))
                        Click(machine.lblDeal)
                        Dim dealt As Integer() = Cards(machine)
                        Assert.Equal(5, dealt.Distinct().Count())
@@ -151,6 +158,8 @@ Public Class PokerTests
                        Dim dealt As Integer() = Cards(machine)
                        Click(machine.picCard1)
                        Click(machine.picCard3)
+                       ' A click on a held card while the draw is dealt does not free it.
+                       OnNextImage(machine.picCard2, Sub() Click(machine.picCard1))
                        Click(machine.lblDeal)
                        Dim drawn As Integer() = Cards(machine)
                        Assert.Equal({"HOLD", "DRAW", "HOLD", "DRAW", "DRAW"}, Holds(machine))
