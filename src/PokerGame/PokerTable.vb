@@ -18,16 +18,16 @@ Module PokerTable
     ''' </summary>
     Public ImageOffset As Integer = 4
     Public AnimationDelay As Single = 0.1F
-    Public IsCardLocked As Boolean = False
-    Public IsCardSelected As Boolean = False
-    Public UsePresetHandA As Boolean = False
-    Public UsePresetHandB As Boolean = False
-    Public IsDoubleUp As Boolean = False
-    Public IsSwapAllowed As Boolean = False
-    Public IsCashOut As Boolean = False
-    Public IsBetPlaced As Boolean = False
-    Public IsAutoHold As Boolean = False
-    Public IsDrawPhase As Boolean = False
+    Public UsePresetRoyalFlush As Boolean = False
+    Public UsePresetStraightFlush As Boolean = False
+    Public UsePresetStraight As Boolean = False
+    Public UsePresetFlush As Boolean = False
+    Public UsePresetThreeOfAKind As Boolean = False
+    Public UsePresetFourOfAKind As Boolean = False
+    Public UsePresetFullHouse As Boolean = False
+    Public UsePresetTwoPair As Boolean = False
+    Public UsePresetPairOfAces As Boolean = False
+    Public UsePresetAceLowStraight As Boolean = False
 
     Public Sub ShowHoldStatus(ByVal holdLabel As Object)
         ' Clicks toggle HOLD only while IsHeld is true. At any other time the label stays as it
@@ -147,70 +147,70 @@ DealAgain:
 
             ' Each set flag overwrites the random hand with a fixed one. If several flags are set,
             ' the last block reached wins. The deck record still lists the randomly dealt cards.
-            If IsCardLocked Then
+            If UsePresetRoyalFlush Then
                 DirectCast(Hand, Integer())(0) = 55
                 DirectCast(Hand, Integer())(1) = 56
                 DirectCast(Hand, Integer())(2) = 57
                 DirectCast(Hand, Integer())(3) = 58
                 DirectCast(Hand, Integer())(4) = 59
             End If
-            If IsCardSelected Then
+            If UsePresetStraightFlush Then
                 DirectCast(Hand, Integer())(0) = 8
                 DirectCast(Hand, Integer())(1) = 9
                 DirectCast(Hand, Integer())(2) = 10
                 DirectCast(Hand, Integer())(3) = 11
                 DirectCast(Hand, Integer())(4) = 12
             End If
-            If UsePresetHandA Then
+            If UsePresetStraight Then
                 DirectCast(Hand, Integer())(0) = 8
                 DirectCast(Hand, Integer())(1) = 22
                 DirectCast(Hand, Integer())(2) = 49
                 DirectCast(Hand, Integer())(3) = 11
                 DirectCast(Hand, Integer())(4) = 38
             End If
-            If UsePresetHandB Then
+            If UsePresetFlush Then
                 DirectCast(Hand, Integer())(0) = 8
                 DirectCast(Hand, Integer())(1) = 11
                 DirectCast(Hand, Integer())(2) = 13
                 DirectCast(Hand, Integer())(3) = 15
                 DirectCast(Hand, Integer())(4) = 17
             End If
-            If IsDoubleUp Then
+            If UsePresetThreeOfAKind Then
                 DirectCast(Hand, Integer())(0) = 8
                 DirectCast(Hand, Integer())(1) = 22
                 DirectCast(Hand, Integer())(2) = 21
                 DirectCast(Hand, Integer())(3) = 11
                 DirectCast(Hand, Integer())(4) = 34
             End If
-            If IsSwapAllowed Then
+            If UsePresetFourOfAKind Then
                 DirectCast(Hand, Integer())(0) = 8
                 DirectCast(Hand, Integer())(1) = 22
                 DirectCast(Hand, Integer())(2) = 21
                 DirectCast(Hand, Integer())(3) = 47
                 DirectCast(Hand, Integer())(4) = 34
             End If
-            If IsCashOut Then
+            If UsePresetFullHouse Then
                 DirectCast(Hand, Integer())(0) = 33
                 DirectCast(Hand, Integer())(1) = 46
                 DirectCast(Hand, Integer())(2) = 59
                 DirectCast(Hand, Integer())(3) = 45
                 DirectCast(Hand, Integer())(4) = 58
             End If
-            If IsBetPlaced Then
+            If UsePresetTwoPair Then
                 DirectCast(Hand, Integer())(0) = 33
                 DirectCast(Hand, Integer())(1) = 46
                 DirectCast(Hand, Integer())(2) = 56
                 DirectCast(Hand, Integer())(3) = 45
                 DirectCast(Hand, Integer())(4) = 58
             End If
-            If IsAutoHold Then
+            If UsePresetPairOfAces Then
                 DirectCast(Hand, Integer())(0) = 33
                 DirectCast(Hand, Integer())(1) = 46
                 DirectCast(Hand, Integer())(2) = 50
                 DirectCast(Hand, Integer())(3) = 42
                 DirectCast(Hand, Integer())(4) = 52
             End If
-            If IsDrawPhase Then
+            If UsePresetAceLowStraight Then
                 DirectCast(Hand, Integer())(0) = 36
                 DirectCast(Hand, Integer())(1) = 47
                 DirectCast(Hand, Integer())(2) = 35

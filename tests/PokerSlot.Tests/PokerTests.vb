@@ -16,7 +16,7 @@ Public Class PokerTests
         Credits.Mode = Credits.CreditMode
     End Sub
 
-    Private Shared ReadOnly Presets As String() = {"IsCardLocked", "IsCardSelected", "UsePresetHandA", "UsePresetHandB", "IsDoubleUp", "IsSwapAllowed", "IsCashOut", "IsBetPlaced", "IsAutoHold", "IsDrawPhase"}
+    Private Shared ReadOnly Presets As String() = {"UsePresetRoyalFlush", "UsePresetStraightFlush", "UsePresetStraight", "UsePresetFlush", "UsePresetThreeOfAKind", "UsePresetFourOfAKind", "UsePresetFullHouse", "UsePresetTwoPair", "UsePresetPairOfAces", "UsePresetAceLowStraight"}
 
     Private Shared Sub SetPreset(ByVal name As String, ByVal value As Boolean)
         GetType(frmPokerSlot).Assembly.GetType("PokerGame.PokerTable").GetField(name).SetValue(Nothing, value)
@@ -174,18 +174,18 @@ Public Class PokerTests
     ''' The bet is cleared before the draw, so that the rating is paid at once.
     ''' </summary>
     <Theory>
-    <InlineData("IsCardLocked", "Royal Flush!!!")>
-    <InlineData("IsCardSelected", "Strait Flush!!!")>
+    <InlineData("UsePresetRoyalFlush", "Royal Flush!!!")>
+    <InlineData("UsePresetStraightFlush", "Strait Flush!!!")>
     <InlineData("8 9 10 11 20", "Strait Flush!!!")>
-    <InlineData("IsSwapAllowed", "4 of a kind!")>
-    <InlineData("IsCashOut", "Full house!")>
-    <InlineData("UsePresetHandB", "Flush!")>
-    <InlineData("UsePresetHandA", "Strait!")>
+    <InlineData("UsePresetFourOfAKind", "4 of a kind!")>
+    <InlineData("UsePresetFullHouse", "Full house!")>
+    <InlineData("UsePresetFlush", "Flush!")>
+    <InlineData("UsePresetStraight", "Strait!")>
     <InlineData("16 30 44 58 59", "Strait!")>
-    <InlineData("IsDrawPhase", "Strait!")>
-    <InlineData("IsDoubleUp", "3 of a kind!")>
-    <InlineData("IsBetPlaced", "2 Pair!")>
-    <InlineData("IsAutoHold", "Pair!")>
+    <InlineData("UsePresetAceLowStraight", "Strait!")>
+    <InlineData("UsePresetThreeOfAKind", "3 of a kind!")>
+    <InlineData("UsePresetTwoPair", "2 Pair!")>
+    <InlineData("UsePresetPairOfAces", "Pair!")>
     <InlineData("16 29 9 37 52", "")>
     Public Sub DrawRatesTheHand(ByVal hand As String, ByVal rating As String)
         If Presets.Contains(hand) Then SetPreset(hand, True)
@@ -208,7 +208,7 @@ Public Class PokerTests
 
     <Fact>
     Public Sub DrawPaysTheWinAndClearsTheBet()
-        SetPreset("IsBetPlaced", True)
+        SetPreset("UsePresetTwoPair", True)
         Play(3, 2, Sub(machine)
                        Click(machine.lblDeal)
                        HoldAll(machine)
@@ -226,7 +226,7 @@ Public Class PokerTests
 
     <Fact>
     Public Sub WinTextShowsAsCashInCashMode()
-        SetPreset("IsAutoHold", True)
+        SetPreset("UsePresetPairOfAces", True)
         Play(2, 1, Sub(machine)
                        Click(machine.lblCash)
                        Click(machine.lblDeal)
@@ -234,8 +234,8 @@ Public Class PokerTests
                        Click(machine.lblDeal)
                        Assert.Equal("$0.25 won", machine.lblWin.Text)
                        Assert.Equal("$0.50", machine.lblCredits.Text)
-                       SetPreset("IsAutoHold", False)
-                       SetPreset("UsePresetHandB", True)
+                       SetPreset("UsePresetPairOfAces", False)
+                       SetPreset("UsePresetFlush", True)
                        Click(machine.lblBet)
                        Click(machine.lblDeal)
                        HoldAll(machine)
