@@ -3,12 +3,11 @@ Namespace Global.PokerGame
 Module PokerTable
     Public ScoreTotal As Integer
     ''' <summary>
-    ''' Bounds are inclusive, so this holds 53 slots, 0 to 52. Stored as Object, it is cast back
-    ''' with DirectCast wherever it is used.
+    ''' Bounds are inclusive, so this holds 53 slots, 0 to 52.
     ''' </summary>
-    Public Deck As Object = New Integer(52) {}
+    Public Deck As Integer() = New Integer(52) {}
     Public DeckIndex As Integer = 0
-    Public Hand As Object = New Integer(4) {}
+    Public Hand As Integer() = New Integer(4) {}
     Public SelectedSlot As Integer = -1
     Public IsHeld As Boolean = False
     Public IsRoundOver As Boolean = True
@@ -121,11 +120,11 @@ Module PokerTable
             ' 99 marks an empty slot because it lies outside the card range 8 to 59. The
             ' replacement draw scans all 53 slots, so the marker must never equal a card.
             For deckSlot = 0 To 52
-                DirectCast(Deck, Integer())(deckSlot) = 99
+                Deck(deckSlot) = 99
             Next
             DeckIndex = 0
             For handSlot = 0 To 4
-                DirectCast(Hand, Integer())(handSlot) = 99
+                Hand(handSlot) = 99
             Next
             For dealSlot = 0 To 4
 DealAgain:
@@ -136,116 +135,116 @@ DealAgain:
                 ' Rejection sampling. If the card is already in this hand, jump back and draw
                 ' again. The unfilled slots still hold 99, which never matches a card.
                 For checkSlot = 0 To 4
-                    If card = DirectCast(Hand, Integer())(checkSlot) Then
+                    If card = Hand(checkSlot) Then
                         GoTo DealAgain
                     End If
                 Next
-                DirectCast(Hand, Integer())(dealSlot) = card
-                DirectCast(Deck, Integer())(DeckIndex) = card
+                Hand(dealSlot) = card
+                Deck(DeckIndex) = card
                 DeckIndex += 1
             Next
 
             ' Each set flag overwrites the random hand with a fixed one. If several flags are set,
             ' the last block reached wins. The deck record still lists the randomly dealt cards.
             If UsePresetRoyalFlush Then
-                DirectCast(Hand, Integer())(0) = 55
-                DirectCast(Hand, Integer())(1) = 56
-                DirectCast(Hand, Integer())(2) = 57
-                DirectCast(Hand, Integer())(3) = 58
-                DirectCast(Hand, Integer())(4) = 59
+                Hand(0) = 55
+                Hand(1) = 56
+                Hand(2) = 57
+                Hand(3) = 58
+                Hand(4) = 59
             End If
             If UsePresetStraightFlush Then
-                DirectCast(Hand, Integer())(0) = 8
-                DirectCast(Hand, Integer())(1) = 9
-                DirectCast(Hand, Integer())(2) = 10
-                DirectCast(Hand, Integer())(3) = 11
-                DirectCast(Hand, Integer())(4) = 12
+                Hand(0) = 8
+                Hand(1) = 9
+                Hand(2) = 10
+                Hand(3) = 11
+                Hand(4) = 12
             End If
             If UsePresetStraight Then
-                DirectCast(Hand, Integer())(0) = 8
-                DirectCast(Hand, Integer())(1) = 22
-                DirectCast(Hand, Integer())(2) = 49
-                DirectCast(Hand, Integer())(3) = 11
-                DirectCast(Hand, Integer())(4) = 38
+                Hand(0) = 8
+                Hand(1) = 22
+                Hand(2) = 49
+                Hand(3) = 11
+                Hand(4) = 38
             End If
             If UsePresetFlush Then
-                DirectCast(Hand, Integer())(0) = 8
-                DirectCast(Hand, Integer())(1) = 11
-                DirectCast(Hand, Integer())(2) = 13
-                DirectCast(Hand, Integer())(3) = 15
-                DirectCast(Hand, Integer())(4) = 17
+                Hand(0) = 8
+                Hand(1) = 11
+                Hand(2) = 13
+                Hand(3) = 15
+                Hand(4) = 17
             End If
             If UsePresetThreeOfAKind Then
-                DirectCast(Hand, Integer())(0) = 8
-                DirectCast(Hand, Integer())(1) = 22
-                DirectCast(Hand, Integer())(2) = 21
-                DirectCast(Hand, Integer())(3) = 11
-                DirectCast(Hand, Integer())(4) = 34
+                Hand(0) = 8
+                Hand(1) = 22
+                Hand(2) = 21
+                Hand(3) = 11
+                Hand(4) = 34
             End If
             If UsePresetFourOfAKind Then
-                DirectCast(Hand, Integer())(0) = 8
-                DirectCast(Hand, Integer())(1) = 22
-                DirectCast(Hand, Integer())(2) = 21
-                DirectCast(Hand, Integer())(3) = 47
-                DirectCast(Hand, Integer())(4) = 34
+                Hand(0) = 8
+                Hand(1) = 22
+                Hand(2) = 21
+                Hand(3) = 47
+                Hand(4) = 34
             End If
             If UsePresetFullHouse Then
-                DirectCast(Hand, Integer())(0) = 33
-                DirectCast(Hand, Integer())(1) = 46
-                DirectCast(Hand, Integer())(2) = 59
-                DirectCast(Hand, Integer())(3) = 45
-                DirectCast(Hand, Integer())(4) = 58
+                Hand(0) = 33
+                Hand(1) = 46
+                Hand(2) = 59
+                Hand(3) = 45
+                Hand(4) = 58
             End If
             If UsePresetTwoPair Then
-                DirectCast(Hand, Integer())(0) = 33
-                DirectCast(Hand, Integer())(1) = 46
-                DirectCast(Hand, Integer())(2) = 56
-                DirectCast(Hand, Integer())(3) = 45
-                DirectCast(Hand, Integer())(4) = 58
+                Hand(0) = 33
+                Hand(1) = 46
+                Hand(2) = 56
+                Hand(3) = 45
+                Hand(4) = 58
             End If
             If UsePresetPairOfAces Then
-                DirectCast(Hand, Integer())(0) = 33
-                DirectCast(Hand, Integer())(1) = 46
-                DirectCast(Hand, Integer())(2) = 50
-                DirectCast(Hand, Integer())(3) = 42
-                DirectCast(Hand, Integer())(4) = 52
+                Hand(0) = 33
+                Hand(1) = 46
+                Hand(2) = 50
+                Hand(3) = 42
+                Hand(4) = 52
             End If
             If UsePresetAceLowStraight Then
-                DirectCast(Hand, Integer())(0) = 36
-                DirectCast(Hand, Integer())(1) = 47
-                DirectCast(Hand, Integer())(2) = 35
-                DirectCast(Hand, Integer())(3) = 50
-                DirectCast(Hand, Integer())(4) = 46
+                Hand(0) = 36
+                Hand(1) = 47
+                Hand(2) = 35
+                Hand(3) = 50
+                Hand(4) = 46
             End If
 
             ' Refresh paints the new face right away. Otherwise the busy-wait would delay the
             ' paint until the whole deal finished.
-            CType(card1, Control).BackgroundImage = CType(images, ImageList).Images(DirectCast(Hand, Integer())(0))
+            CType(card1, Control).BackgroundImage = CType(images, ImageList).Images(Hand(0))
             CType(card1, Control).Refresh()
             WaitSeconds(AnimationDelay)
             ' The Tag holds the card value. The hand is later rated from the Tags, not from Hand,
             ' so every shown card must get its Tag set.
-            CType(card1, Control).Tag = DirectCast(Hand, Integer())(0)
+            CType(card1, Control).Tag = Hand(0)
             My.Computer.Audio.Play(My.Resources.CardSound, AudioPlayMode.Background)
             WaitSeconds(AnimationDelay)
-            CType(card2, Control).BackgroundImage = CType(images, ImageList).Images(DirectCast(Hand, Integer())(1))
+            CType(card2, Control).BackgroundImage = CType(images, ImageList).Images(Hand(1))
             CType(card2, Control).Refresh()
-            CType(card2, Control).Tag = DirectCast(Hand, Integer())(1)
+            CType(card2, Control).Tag = Hand(1)
             My.Computer.Audio.Play(My.Resources.CardSound, AudioPlayMode.Background)
             WaitSeconds(AnimationDelay)
-            CType(card3, Control).BackgroundImage = CType(images, ImageList).Images(DirectCast(Hand, Integer())(2))
+            CType(card3, Control).BackgroundImage = CType(images, ImageList).Images(Hand(2))
             CType(card3, Control).Refresh()
-            CType(card3, Control).Tag = DirectCast(Hand, Integer())(2)
+            CType(card3, Control).Tag = Hand(2)
             My.Computer.Audio.Play(My.Resources.CardSound, AudioPlayMode.Background)
             WaitSeconds(AnimationDelay)
-            CType(card4, Control).BackgroundImage = CType(images, ImageList).Images(DirectCast(Hand, Integer())(3))
+            CType(card4, Control).BackgroundImage = CType(images, ImageList).Images(Hand(3))
             CType(card4, Control).Refresh()
-            CType(card4, Control).Tag = DirectCast(Hand, Integer())(3)
+            CType(card4, Control).Tag = Hand(3)
             My.Computer.Audio.Play(My.Resources.CardSound, AudioPlayMode.Background)
             WaitSeconds(AnimationDelay)
-            CType(card5, Control).BackgroundImage = CType(images, ImageList).Images(DirectCast(Hand, Integer())(4))
+            CType(card5, Control).BackgroundImage = CType(images, ImageList).Images(Hand(4))
             CType(card5, Control).Refresh()
-            CType(card5, Control).Tag = DirectCast(Hand, Integer())(4)
+            CType(card5, Control).Tag = Hand(4)
             My.Computer.Audio.Play(My.Resources.CardSound, AudioPlayMode.Background)
             WaitSeconds(AnimationDelay)
             ' Stops the last card sound so it does not overlap the next stage.
@@ -286,15 +285,15 @@ DrawAgain:
                 ' The scan covers the whole deck record: the five dealt cards, the cards drawn so
                 ' far this round and the 99 markers. A replacement card can therefore never repeat
                 ' a card seen this round.
-                For deckPos = 0 To UBound(CType(Deck, Array), 1)
-                    If card = DirectCast(Deck, Integer())(deckPos) Then
+                For deckPos = 0 To UBound(Deck, 1)
+                    If card = Deck(deckPos) Then
                         GoTo DrawAgain
                     End If
                 Next
                 newCards(cardIndex) = card
                 ' Drawn cards are appended after the five dealt ones, so DeckIndex reaches at most
                 ' 10 of the 53 slots.
-                DirectCast(Deck, Integer())(DeckIndex) = card
+                Deck(DeckIndex) = card
                 DeckIndex += 1
             Next
 
