@@ -54,10 +54,7 @@ Module PokerTable
     ''' This busy-waits, but it calls DoEvents so the form keeps repainting between animation steps.
     ''' </summary>
     Public Sub WaitSeconds(ByVal seconds As Double)
-        Dim endTime, startTime As Date
-        startTime = Now
-        startTime = startTime.AddSeconds(1.1574074074074073E-05)
-        endTime = startTime.AddSeconds(seconds)
+        Dim endTime As Date = Now.AddSeconds(seconds)
         Do Until Now > endTime
             Application.DoEvents()
         Loop
@@ -713,7 +710,6 @@ DrawAgain:
                 If Accounting.Credits.Bet = 5 Then
                     payout = 4000
                 End If
-                royalFlush = 1
                 handName = "Royal Flush!!!"
             ElseIf straightFlush = 1 Then
                 payout = Accounting.Credits.Bet * 50
