@@ -22,7 +22,7 @@ Partial Public Class QuestionForm
     'Variable Boolean used to determine if the answer is correct or incorrect
     Public correct As Boolean = False
     Public firstForm As frmTrivaBoard
-    Dim sa As String
+    Dim correctAnswer As String
     ''' <summary>
     ''' QuestionNumber must be 1 to 20 before the form loads. It picks row QuestionNumber - 1, so 0
     ''' or 21 falls outside the filled rows.
@@ -62,7 +62,7 @@ Partial Public Class QuestionForm
         'Sets the text of the last answer choice
         Me.radChoice4.Text = qa(QuestionNumber - 1, 4)
         ' the correct answer is in the last column of the question's row
-        sa = qa(QuestionNumber - 1, 5)
+        correctAnswer = qa(QuestionNumber - 1, 5)
 
     End Sub
     'When the submit button is clicked, check the selected answer
@@ -70,25 +70,25 @@ Partial Public Class QuestionForm
         Dim correct1, correct2, correct3, correct4 As Boolean
 
         ' A choice counts only if the answer line equals that choice's text.
-        If radChoice1.Checked() And (radChoice1.Text = sa) Then
+        If radChoice1.Checked() And (radChoice1.Text = correctAnswer) Then
             correct1 = True
         Else
             correct1 = False
         End If
 
-        If radChoice2.Checked() And (radChoice2.Text = sa) Then
+        If radChoice2.Checked() And (radChoice2.Text = correctAnswer) Then
             correct2 = True
         Else
             correct2 = False
         End If
 
-        If radChoice3.Checked() And (radChoice3.Text = sa) Then
+        If radChoice3.Checked() And (radChoice3.Text = correctAnswer) Then
             correct3 = True
         Else
             correct3 = False
         End If
 
-        If radChoice4.Checked() And (radChoice4.Text = sa) Then
+        If radChoice4.Checked() And (radChoice4.Text = correctAnswer) Then
             correct4 = True
         Else
             correct4 = False
