@@ -9,7 +9,7 @@ Partial Public Class frmTrivaBoard
     ''' The number is set before ShowDialog, and the answer is read only after the dialog
     ''' closes. The button is disabled before check so this question counts as used.
     ''' </summary>
-    Private Sub HandleFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQ20.Click
+    Private Sub OnQuestion20Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQ20.Click
         QuestNum = 20
         FormQuestion.QuestionNumber = QuestNum
         FormQuestion.ShowDialog()
@@ -20,10 +20,8 @@ Partial Public Class frmTrivaBoard
     End Sub
 
     Public Sub NewGame()
-        Dim buttonvisible As Boolean = True
-
         For Each questionButton As Button In New Button() {Me.btnQ1, Me.btnQ2, Me.btnQ3, Me.btnQ4, Me.btnQ5, Me.btnQ6, Me.btnQ7, Me.btnQ8, Me.btnQ9, Me.btnQ10, Me.btnQ11, Me.btnQ12, Me.btnQ13, Me.btnQ14, Me.btnQ15, Me.btnQ16, Me.btnQ17, Me.btnQ18, Me.btnQ19, Me.btnQ20}
-            questionButton.Enabled = buttonvisible
+            questionButton.Enabled = True
         Next
 
         Me.btnQ1.Text = "200"

@@ -3,7 +3,7 @@ Partial Class frmTrivaBoard
 
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
-        Me._components = New System.ComponentModel.Container
+        Me.components = New System.ComponentModel.Container
         Me.lblCategory1 = New System.Windows.Forms.Label
         Me.lblCategory2 = New System.Windows.Forms.Label
         Me.lblCategory3 = New System.Windows.Forms.Label
@@ -32,7 +32,7 @@ Partial Class frmTrivaBoard
         Me.lblTotal = New System.Windows.Forms.Label
         Me.lblPlayer = New System.Windows.Forms.Label
         Me.lblScore = New System.Windows.Forms.Label
-        Me.MainMenu1 = New System.Windows.Forms.MainMenu(Me._components)
+        Me.MainMenu1 = New System.Windows.Forms.MainMenu(Me.components)
         Me.btnExit = New System.Windows.Forms.Button
         Me.btnNewGame = New System.Windows.Forms.Button
         Me.SuspendLayout()

@@ -1,7 +1,7 @@
 Partial Class frmTrivaBoard
     Inherits System.Windows.Forms.Form
 
-    Private _components As System.ComponentModel.IContainer
+    Private components As System.ComponentModel.IContainer
     Friend WithEvents lblCategory1 As System.Windows.Forms.Label
     Friend WithEvents lblCategory2 As System.Windows.Forms.Label
     Friend WithEvents lblCategory3 As System.Windows.Forms.Label

@@ -16,7 +16,7 @@ Partial Public Class frmTrivaBoard
         FormQuestion = New QuestionForm()
     End Sub
 
-    Private Sub OnNewGameClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub HandleFormLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         NewGame()
     End Sub
 
