@@ -1,6 +1,8 @@
 Partial Class frmTrivaBoard
     Inherits System.Windows.Forms.Form
 
+    Friend WithEvents btnExit As System.Windows.Forms.Button
+    Friend WithEvents btnNewGame As System.Windows.Forms.Button
     Private components As System.ComponentModel.IContainer
     Friend WithEvents lblCategory1 As System.Windows.Forms.Label
     Friend WithEvents lblCategory2 As System.Windows.Forms.Label
