@@ -21,7 +21,7 @@ Public Class frmPokerSlot
 
     Private Sub OnCardClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles picCard1.Click, picCard2.Click, picCard3.Click, picCard4.Click, picCard5.Click
         ' Each card's hold label stands under it and has its number.
-        ShowHoldStatus(Controls(CStr(sender.Name).Replace("picCard", "lblHold")))
+        ToggleHold(Controls(CStr(sender.Name).Replace("picCard", "lblHold")))
     End Sub
 
     Private Sub OnDealClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDeal.Click

@@ -9,13 +9,13 @@ Module PokerTable
     Public DeckIndex As Integer = 0
     Public Hand As Integer() = New Integer(4) {}
     Public SelectedSlot As Integer = -1
-    Public IsHeld As Boolean = False
+    Public IsHoldAllowed As Boolean = False
     Public IsRoundOver As Boolean = True
     ''' <summary>
     ''' This selects the card-back image, 0 to 7. The default of 4 matches "Deck 5" in
     ''' UpdateDeckLabels.
     ''' </summary>
-    Public ImageOffset As Integer = 4
+    Public CardBackIndex As Integer = 4
     Public AnimationDelay As Single = 0.1F
     Public UsePresetRoyalFlush As Boolean = False
     Public UsePresetStraightFlush As Boolean = False
@@ -28,10 +28,10 @@ Module PokerTable
     Public UsePresetPairOfAces As Boolean = False
     Public UsePresetAceLowStraight As Boolean = False
 
-    Public Sub ShowHoldStatus(ByVal holdLabel As Object)
-        ' Clicks toggle HOLD only while IsHeld is true. At any other time the label stays as it
-        ' is.
-        If IsHeld Then
+    Public Sub ToggleHold(ByVal holdLabel As Object)
+        ' Clicks toggle HOLD only while IsHoldAllowed is true. At any other time the label stays
+        ' as it is.
+        If IsHoldAllowed Then
             If CType(holdLabel, Label).Text <> "HOLD" Then
                 CType(holdLabel, Label).Text = "HOLD"
             Else
@@ -103,15 +103,15 @@ Module PokerTable
             CType(hold3, Label).Text = ""
             CType(hold4, Label).Text = ""
             CType(hold5, Label).Text = ""
-            CType(card1, Control).BackgroundImage = CType(images, ImageList).Images(ImageOffset)
+            CType(card1, Control).BackgroundImage = CType(images, ImageList).Images(CardBackIndex)
             WaitSeconds(AnimationDelay)
-            CType(card2, Control).BackgroundImage = CType(images, ImageList).Images(ImageOffset)
+            CType(card2, Control).BackgroundImage = CType(images, ImageList).Images(CardBackIndex)
             WaitSeconds(AnimationDelay)
-            CType(card3, Control).BackgroundImage = CType(images, ImageList).Images(ImageOffset)
+            CType(card3, Control).BackgroundImage = CType(images, ImageList).Images(CardBackIndex)
             WaitSeconds(AnimationDelay)
-            CType(card4, Control).BackgroundImage = CType(images, ImageList).Images(ImageOffset)
+            CType(card4, Control).BackgroundImage = CType(images, ImageList).Images(CardBackIndex)
             WaitSeconds(AnimationDelay)
-            CType(card5, Control).BackgroundImage = CType(images, ImageList).Images(ImageOffset)
+            CType(card5, Control).BackgroundImage = CType(images, ImageList).Images(CardBackIndex)
             WaitSeconds(AnimationDelay)
 
             ' 99 marks an empty slot because it lies outside the card range 8 to 59. The
@@ -127,7 +127,7 @@ Module PokerTable
 DealAgain:
                 Randomize()
                 ' Rnd() is in [0,1), so Int gives 0 to 51 and the card value is 8 to 59. Values 0
-                ' to 7 are the card-back images chosen by ImageOffset.
+                ' to 7 are the card-back images chosen by CardBackIndex.
                 card = CInt(Int(Rnd() * 52) + 8)
                 ' Rejection sampling. If the card is already in this hand, jump back and draw
                 ' again. The unfilled slots still hold 99, which never matches a card.
@@ -249,10 +249,10 @@ DealAgain:
             CType(dealLabel, Label).Text = "Draw"
             ' Hold toggling is allowed only between the deal and the draw. It is cleared again
             ' when the draw starts.
-            IsHeld = True
+            IsHoldAllowed = True
         ElseIf CType(dealLabel, Label).Text = "Draw" Then
             CType(dealLabel, Label).Text = ""
-            IsHeld = False
+            IsHoldAllowed = False
             ' Holds are read from the label text. Only the exact text "HOLD" counts, so "DRAW" and
             ' "" both mean the card is replaced.
             If CType(hold1, Label).Text = "HOLD" Then
@@ -302,19 +302,19 @@ DrawAgain:
             ' Face-down backs go on every replaced slot first, so the new cards then appear one by
             ' one.
             If CType(hold1, Label).Text <> "HOLD" Then
-                CType(card1, Control).BackgroundImage = CType(images, ImageList).Images(ImageOffset)
+                CType(card1, Control).BackgroundImage = CType(images, ImageList).Images(CardBackIndex)
             End If
             If CType(hold2, Label).Text <> "HOLD" Then
-                CType(card2, Control).BackgroundImage = CType(images, ImageList).Images(ImageOffset)
+                CType(card2, Control).BackgroundImage = CType(images, ImageList).Images(CardBackIndex)
             End If
             If CType(hold3, Label).Text <> "HOLD" Then
-                CType(card3, Control).BackgroundImage = CType(images, ImageList).Images(ImageOffset)
+                CType(card3, Control).BackgroundImage = CType(images, ImageList).Images(CardBackIndex)
             End If
             If CType(hold4, Label).Text <> "HOLD" Then
-                CType(card4, Control).BackgroundImage = CType(images, ImageList).Images(ImageOffset)
+                CType(card4, Control).BackgroundImage = CType(images, ImageList).Images(CardBackIndex)
             End If
             If CType(hold5, Label).Text <> "HOLD" Then
-                CType(card5, Control).BackgroundImage = CType(images, ImageList).Images(ImageOffset)
+                CType(card5, Control).BackgroundImage = CType(images, ImageList).Images(CardBackIndex)
             End If
 
             ' New cards fill the non-held slots from left to right. Each pass of the loop takes
@@ -767,7 +767,7 @@ DrawAgain:
             End If
             CType(dealLabel, Label).Text = "Deal"
             CType(messageLabel, Label).Text = ""
-            IsHeld = False
+            IsHoldAllowed = False
             IsRoundOver = True
             ' Clearing the bet makes the next Deal return at once, until a new bet is placed.
             Accounting.Credits.Bet = 0
@@ -776,33 +776,33 @@ DrawAgain:
 
     ''' <summary>
     ''' The label cycles from Deck 1 through Deck 8 and back to Deck 1. The new label "Deck n" sets
-    ''' ImageOffset to n - 1. Any other text leaves both unchanged.
+    ''' CardBackIndex to n - 1. Any other text leaves both unchanged.
     ''' </summary>
     Public Sub UpdateDeckLabels(ByVal deckLabel As Object)
         If CType(deckLabel, Label).Text = "Deck 1" Then
             CType(deckLabel, Label).Text = "Deck 2"
-            ImageOffset = 1
+            CardBackIndex = 1
         ElseIf CType(deckLabel, Label).Text = "Deck 2" Then
             CType(deckLabel, Label).Text = "Deck 3"
-            ImageOffset = 2
+            CardBackIndex = 2
         ElseIf CType(deckLabel, Label).Text = "Deck 3" Then
             CType(deckLabel, Label).Text = "Deck 4"
-            ImageOffset = 3
+            CardBackIndex = 3
         ElseIf CType(deckLabel, Label).Text = "Deck 4" Then
             CType(deckLabel, Label).Text = "Deck 5"
-            ImageOffset = 4
+            CardBackIndex = 4
         ElseIf CType(deckLabel, Label).Text = "Deck 5" Then
             CType(deckLabel, Label).Text = "Deck 6"
-            ImageOffset = 5
+            CardBackIndex = 5
         ElseIf CType(deckLabel, Label).Text = "Deck 6" Then
             CType(deckLabel, Label).Text = "Deck 7"
-            ImageOffset = 6
+            CardBackIndex = 6
         ElseIf CType(deckLabel, Label).Text = "Deck 7" Then
             CType(deckLabel, Label).Text = "Deck 8"
-            ImageOffset = 7
+            CardBackIndex = 7
         ElseIf CType(deckLabel, Label).Text = "Deck 8" Then
             CType(deckLabel, Label).Text = "Deck 1"
-            ImageOffset = 0
+            CardBackIndex = 0
         End If
     End Sub
 End Module

@@ -6,8 +6,8 @@ Public Class PokerTests
     Sub New()
         AnimationDelay = 0
         IsRoundOver = True
-        IsHeld = False
-        ImageOffset = 4
+        IsHoldAllowed = False
+        CardBackIndex = 4
         For Each preset As String In Presets
             SetPreset(preset, False)
         Next
@@ -129,7 +129,7 @@ Public Class PokerTests
                        Assert.Equal(5, dealt.Distinct().Count())
                        Assert.All(dealt, Sub(card) Assert.InRange(card, 8, 59))
                        Assert.Equal("Draw", machine.lblDeal.Text)
-                       Assert.True(IsHeld)
+                       Assert.True(IsHoldAllowed)
                        Assert.False(IsRoundOver)
                        Assert.Equal(1, Credits.Bet)
                    End Sub)
